@@ -21,4 +21,5 @@ Module modDefinitions
     Public Const pcExtendedPropertiesXlsx As String = ";Extended Properties=""Excel 12.0 Xml;HDR=YES"";"            '.xlsx file format
     Public Const pcExtendedPropertiesXlsm As String = ";Extended Properties=""Excel 12.0 Macro;HDR=YES"";"          '.xlsm file format
     Public Const pcExtendedPropertiesXlsb As String = ";Extended Properties=""Excel 12.0;HDR=YES"";"                '.xlsb file format
+    Public Const pcExtendedPropertiesXls As String = ";Extended Properties=""Excel 8.0;HDR=YES"";"                 '.xls file format
 End Module
