@@ -28,6 +28,26 @@ Public Class frmOpenFileTests
         End Using
     End Sub
 
+    <Theory>
+    <InlineData("Mappe.xlsx")>
+    <InlineData("Mappe.xlsm")>
+    <InlineData("Mappe.xlsb")>
+    <InlineData("Mappe.xls")>
+    Public Sub Check_Workbook_ListsPlainSheetNames(vFile As String)
+        Using vForm As frmOpenFile = Check(Workbook(vFile))
+            Assert.Equal({"Daten", "Mein Blatt"}, vForm.lboWorksheets.Items.Cast(Of String)())
+            Assert.Equal("", vForm.tboHinweise.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Check_TextFileAsWorkbook_ShowsErrorAndListsNothing()
+        Using vForm As frmOpenFile = Check(Workbook("KeineMappe.xlsx"))
+            Assert.NotEmpty(vForm.tboHinweise.Text)
+            Assert.Empty(vForm.lboWorksheets.Items)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Cancel_ClosesForm()
         Dim vForm As New frmOpenFile()
@@ -36,6 +56,10 @@ Public Class frmOpenFileTests
         vForm.btnCancel.PerformClick()
         Assert.True(vForm.IsDisposed)
     End Sub
+
+    Private Shared Function Workbook(vFile As String) As String
+        Return IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Workbooks", vFile)
+    End Function
 
     Private Shared Function Check(vPath As String) As frmOpenFile
         Dim vForm As New frmOpenFile()
