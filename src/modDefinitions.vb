@@ -6,7 +6,7 @@ Module modDefinitions
         Xls = 4
     End Enum
 
-    Public Const pcExtenisonExcel As String = ".xls*"
+    Public Const pcExtensionExcel As String = ".xls*"
     Public Const pcPlaceholderSign As String = "%%"
     Public Const pcApostrophe As String = "'"
 
